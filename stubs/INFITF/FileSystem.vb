@@ -1,0 +1,45 @@
+' Stand-in for the CAD host's automation library INFITF: its file system, which lists
+' the real folders.
+Public Class FileSystem
+    Public Function GetFolder(Path As String) As Folder
+        Return New Folder(Path)
+    End Function
+End Class
+
+Public Class Folder
+    Public ReadOnly Property Path As String
+
+    Friend Sub New(folderPath As String)
+        _Path = folderPath
+    End Sub
+
+    Public ReadOnly Property Files As Files
+        Get
+            Return New Files(Path)
+        End Get
+    End Property
+End Class
+
+Public Class Files
+    Implements IEnumerable
+
+    Private ReadOnly Items As New List(Of File)
+
+    Friend Sub New(folderPath As String)
+        For Each filePath As String In IO.Directory.GetFiles(folderPath)
+            Items.Add(New File(IO.Path.GetFileName(filePath)))
+        Next
+    End Sub
+
+    Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+        Return Items.GetEnumerator()
+    End Function
+End Class
+
+Public Class File
+    Public ReadOnly Property Name As String
+
+    Friend Sub New(fileName As String)
+        _Name = fileName
+    End Sub
+End Class
