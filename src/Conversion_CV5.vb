@@ -17,6 +17,8 @@ Public Class Conversion_CV5
             PathOrigine = dlg.SelectedPath
             CmdRepDestination.Enabled = True
         End If
+        ' Cancelled before any folder was chosen: there is nothing to count.
+        If PathOrigine = "" Then Exit Sub
 
         'Comptage nbre de CATPart et CATProduct .....
         currentFolder = CATIA.FileSystem.GetFolder(PathOrigine)

@@ -81,15 +81,17 @@ Public Class Conversion_CV5Tests
         Assert.True(Control(Of Button)("CmdRepOrigine").Enabled)
     End Sub
 
-    <Fact>
-    Public Sub SourceFolderCountsItsPartsAndProducts()
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub SourceFolderCountsItsPartsAndProductsUnlessCancelled(chosen As Boolean)
         ShowForm()
 
-        ClickAndAnswer("CmdRepOrigine", Source)
+        ClickAndAnswer("CmdRepOrigine", If(chosen, Source, Nothing))
 
-        Assert.Equal(" 3", Control(Of Label)("LabelNbPart").Text)
-        Assert.Equal(3, Control(Of ProgressBar)("ProgressBar1").Maximum)
-        Assert.True(Control(Of Button)("CmdRepDestination").Enabled)
+        Assert.Equal(If(chosen, " 3", "..."), Control(Of Label)("LabelNbPart").Text)
+        Assert.Equal(If(chosen, 3, 100), Control(Of ProgressBar)("ProgressBar1").Maximum)
+        Assert.Equal(chosen, Control(Of Button)("CmdRepDestination").Enabled)
     End Sub
 
     <Theory>
