@@ -77,6 +77,7 @@ Public Class Conversion_CV5
         Dim Extension As String = ".stp"
         Dim Ext2 As String = "stp"
         Dim compteur As Integer
+        Dim FileAlerts As Boolean = CATIA.DisplayFileAlerts
 
 
         'Paramétrage de la conversion ...
@@ -120,16 +121,19 @@ Public Class Conversion_CV5
             Dim itempath As String = currentFolder.Path & "\" & file.Name
 
             ' Turns off the application's alert dialogs so that a prompt cannot stop the batch
-            ' halfway through.
+            ' halfway through. They are set back as they were once the batch is done.
             CATIA.DisplayFileAlerts = False
 
             If itemEXT = ".CATPart" Or itemEXT = ".CATProduct" Then
 
                 DocToSave = CATIA.Documents.Open(itempath)
-                ' Only the base name is kept, so "A.CATPart" and "A.CATProduct" both export to the
-                ' same destination file. The format argument takes no leading dot.
-                DocToSave.ExportData(PathDestination & "\" & itemNAME2 & Extension, Ext2)
-                DocToSave.Close()
+                Try
+                    ' Only the base name is kept, so "A.CATPart" and "A.CATProduct" both export to the
+                    ' same destination file. The format argument takes no leading dot.
+                    DocToSave.ExportData(PathDestination & "\" & itemNAME2 & Extension, Ext2)
+                Finally
+                    DocToSave.Close()
+                End Try
                 compteur = compteur + 1
                 ' This stays within Maximum only while the filter here matches the counting filter
                 ' in the folder button handler.
@@ -137,6 +141,7 @@ Public Class Conversion_CV5
 
             End If
         Next file
+        CATIA.DisplayFileAlerts = FileAlerts
 
     End Sub
 
