@@ -29,7 +29,7 @@ Public Class Conversion_CV5
 
             Dim itemName As String = System.IO.Path.GetFileName(file.Name)
             Dim itemEXT As String = System.IO.Path.GetExtension(file.Name)
-            Dim itemNAME2 As String = System.IO.Path.GetFileNameWithoutExtension(file.Name)
+            Dim itemBaseName As String = System.IO.Path.GetFileNameWithoutExtension(file.Name)
             Dim itempath As String = currentFolder.Path & "\" & file.Name
 
             If itemEXT = ".CATPart" Or itemEXT = ".CATProduct" Then
@@ -75,7 +75,7 @@ Public Class Conversion_CV5
         Dim DocToSave As Document
         ' Step is the default here and is also the radio button checked in the designer.
         Dim Extension As String = ".stp"
-        Dim Ext2 As String = "stp"
+        Dim ExportFormat As String = "stp"
         Dim compteur As Integer
         Dim FileAlerts As Boolean = CATIA.DisplayFileAlerts
 
@@ -83,27 +83,27 @@ Public Class Conversion_CV5
         'Paramétrage de la conversion ...
         If RadioButtonSTEP.Checked = True Then
             Extension = ".stp"
-            Ext2 = "stp"
+            ExportFormat = "stp"
         End If
 
         If RadioButtonIGES.Checked = True Then
             Extension = ".igs"
-            Ext2 = "igs"
+            ExportFormat = "igs"
         End If
 
         If RadioButton3DXML.Checked = True Then
             Extension = ".3dxml"
-            Ext2 = "3dxml"
+            ExportFormat = "3dxml"
         End If
 
         If RadioButtonVRML.Checked = True Then
             Extension = ".wrl"
-            Ext2 = "wrl"
+            ExportFormat = "wrl"
         End If
 
         If RadioButtonSTL.Checked = True Then
             Extension = ".stl"
-            Ext2 = "stl"
+            ExportFormat = "stl"
         End If
 
         currentFolder = CATIA.FileSystem.GetFolder(PathOrigine)
@@ -117,7 +117,7 @@ Public Class Conversion_CV5
 
             Dim itemName As String = System.IO.Path.GetFileName(file.Name)
             Dim itemEXT As String = System.IO.Path.GetExtension(file.Name)
-            Dim itemNAME2 As String = System.IO.Path.GetFileNameWithoutExtension(file.Name)
+            Dim itemBaseName As String = System.IO.Path.GetFileNameWithoutExtension(file.Name)
             Dim itempath As String = currentFolder.Path & "\" & file.Name
 
             ' Turns off the application's alert dialogs so that a prompt cannot stop the batch
@@ -130,7 +130,7 @@ Public Class Conversion_CV5
                 Try
                     ' Only the base name is kept, so "A.CATPart" and "A.CATProduct" both export to the
                     ' same destination file. The format argument takes no leading dot.
-                    DocToSave.ExportData(PathDestination & "\" & itemNAME2 & Extension, Ext2)
+                    DocToSave.ExportData(PathDestination & "\" & itemBaseName & Extension, ExportFormat)
                 Finally
                     DocToSave.Close()
                 End Try
