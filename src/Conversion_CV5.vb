@@ -45,7 +45,7 @@ Public Class Conversion_CV5
 
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Conversion_CV5_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Dim CATIA As Application = GetObject(, "CATIA.Application")
             CATIA.Visible = True
