@@ -27,10 +27,7 @@ Public Class Conversion_CV5
         compteurMax = 0
         For Each file In currentFolder.Files
 
-            Dim itemName As String = System.IO.Path.GetFileName(file.Name)
             Dim itemEXT As String = System.IO.Path.GetExtension(file.Name)
-            Dim itemBaseName As String = System.IO.Path.GetFileNameWithoutExtension(file.Name)
-            Dim itempath As String = currentFolder.Path & "\" & file.Name
 
             If itemEXT = ".CATPart" Or itemEXT = ".CATProduct" Then
                 compteurMax = compteurMax + 1
@@ -71,7 +68,6 @@ Public Class Conversion_CV5
         Dim CATIA As Application = GetObject(, "CATIA.Application")
         Dim file As File
         Dim currentFolder As Folder
-        Dim FileName3 As Files
         Dim DocToSave As Document
         ' Step is the default here and is also the radio button checked in the designer.
         Dim Extension As String = ".stp"
@@ -107,15 +103,13 @@ Public Class Conversion_CV5
         End If
 
         currentFolder = CATIA.FileSystem.GetFolder(PathOrigine)
-        FileName3 = currentFolder.Files
 
         compteur = 0
         ProgressBar1.Value = compteur
 
         'boucle de conversion ....
-        For Each file In FileName3
+        For Each file In currentFolder.Files
 
-            Dim itemName As String = System.IO.Path.GetFileName(file.Name)
             Dim itemEXT As String = System.IO.Path.GetExtension(file.Name)
             Dim itemBaseName As String = System.IO.Path.GetFileNameWithoutExtension(file.Name)
             Dim itempath As String = currentFolder.Path & "\" & file.Name
