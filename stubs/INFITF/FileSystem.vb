@@ -13,27 +13,11 @@ Public Class Folder
         _Path = folderPath
     End Sub
 
-    Public ReadOnly Property Files As Files
+    Public ReadOnly Property Files As List(Of File)
         Get
-            Return New Files(Path)
+            Return IO.Directory.GetFiles(Path).Select(Function(filePath) New File(IO.Path.GetFileName(filePath))).ToList()
         End Get
     End Property
-End Class
-
-Public Class Files
-    Implements IEnumerable
-
-    Private ReadOnly Items As New List(Of File)
-
-    Friend Sub New(folderPath As String)
-        For Each filePath As String In IO.Directory.GetFiles(folderPath)
-            Items.Add(New File(IO.Path.GetFileName(filePath)))
-        Next
-    End Sub
-
-    Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-        Return Items.GetEnumerator()
-    End Function
 End Class
 
 Public Class File
